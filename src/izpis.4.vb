@@ -11,7 +11,7 @@ Partial Class izpis
          Else
             MsgBox("Vpisana vrednost je napačna! Številko izberite v spustnem seznamu.")
             ' Setting Text here raises TextChanged again with the restored value.
-            Vrsta1Vel.Text = tmpVrstaVel
+            Vrsta1Vel.Text = tmpVrsta1Vel
          End If
       End If
    End Sub

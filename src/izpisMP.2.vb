@@ -162,7 +162,7 @@ Partial Friend Class izpisMP
 
 #Region "KeyDownEvents"
 
-    Private Sub Datum_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Datum_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles Datum.KeyPress
         EnterVTab(e)
     End Sub
 

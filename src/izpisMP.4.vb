@@ -1,7 +1,7 @@
 Partial Friend Class izpisMP
     Inherits System.Windows.Forms.Form
 
-    Private Sub Datum_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Datum_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Datum.SelectedValueChanged
         Call SpremIzbor("Datum", tmpDatum)
     End Sub
 
