@@ -3,18 +3,7 @@
 ''' about 100/72 larger than asked, so the tests compare counts and spacing, not places on the page.
 ''' </summary>
 Public Class IzpisTest
-    Implements IDisposable
-
-    Private ReadOnly z As Zagon
-
-    Public Sub New()
-        Pocisti()
-        z = Zazeni()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Pocisti()
-    End Sub
+    Inherits PrviZagon
 
     ''' <summary>Sets the margins, label size and grid on a printing form.</summary>
     Private Sub Mreza(f As Form, vodoravno As String, navpicno As String)

@@ -113,3 +113,19 @@ Module Pomagala
                                                Double.Parse(m.Groups(2).Value, Globalization.CultureInfo.InvariantCulture))).ToList()
     End Function
 End Module
+
+''' <summary>Each test begins with a first start of the program and closes every form after.</summary>
+Public MustInherit Class PrviZagon
+    Implements IDisposable
+
+    Protected ReadOnly z As Zagon
+
+    Public Sub New()
+        Pocisti()
+        z = Zazeni()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Pocisti()
+    End Sub
+End Class

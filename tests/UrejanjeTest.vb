@@ -1,17 +1,6 @@
 ''' <summary>Editing on the printing forms: the checks behind each field, Shrani and Zapri.</summary>
 Public Class UrejanjeTest
-    Implements IDisposable
-
-    Private ReadOnly z As Zagon
-
-    Public Sub New()
-        Pocisti()
-        z = Zazeni()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Pocisti()
-    End Sub
+    Inherits PrviZagon
 
     <Fact>
     Public Sub Spremenjeno_polje_postane_modro_in_oznaci_spremembo()

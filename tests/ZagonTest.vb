@@ -1,18 +1,9 @@
 ''' <summary>The start window: first and later starts, the five layout buttons, help and Zapri.</summary>
 Public Class ZagonTest
-    Implements IDisposable
-
-    Public Sub New()
-        Pocisti()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Pocisti()
-    End Sub
+    Inherits PrviZagon
 
     <Fact>
     Public Sub Prvi_zagon_zapise_pet_datotek_s_privzetimi_vrednostmi()
-        Zazeni()
         For n = 1 To 5
             Dim v = Vrednosti(n)
             Assert.Equal(67, v.Length)
@@ -25,7 +16,6 @@ Public Class ZagonTest
 
     <Fact>
     Public Sub Poznejsi_zagon_prebere_datoteke_in_jih_ne_prepise()
-        Zazeni()
         Zamenjaj(5, 4, "Čebelarstvo Kranjc")
         Pocisti(False)
         Zazeni()
@@ -36,7 +26,6 @@ Public Class ZagonTest
 
     <Fact>
     Public Sub Beri_dopolni_skupino_Vrsta1_po_tipu_nalepke()
-        Dim z = Zazeni()
         For n = 1 To 3
             File.WriteAllLines(Mapa & "podatki" & n & ".txt", File.ReadAllLines(Mapa & "podatki" & n & ".txt").Take(61))
         Next
@@ -65,7 +54,6 @@ Public Class ZagonTest
     <InlineData("Obesanke", 4, GetType(izpisO))>
     <InlineData("Izpis", 5, GetType(izpisMP))>
     Public Sub Gumb_odpre_obrazec_s_svojo_datoteko(gumb As String, n As Integer, obrazec As Type)
-        Dim z = Zazeni()
         Zamenjaj(n, 1, "LOT" & n)
         Dim f = Odpri(Of Form)(z.Controls(gumb))
         Assert.IsType(obrazec, f)
@@ -77,7 +65,6 @@ Public Class ZagonTest
 
     <Fact>
     Public Sub Pomoc_pokaze_sliko_in_Zapri_vrne_zacetno_okno()
-        Dim z = Zazeni()
         Dim p = Odpri(Of Pomoc)(z.Button2)
         Assert.False(z.Visible)
         Assert.NotNull(p.PictureBox1.Image)
@@ -89,15 +76,16 @@ Public Class ZagonTest
 
     <Fact>
     Public Sub Zapri_na_zacetnem_oknu_konca_program()
+        Pocisti()
         Dim zaprto = False
         Dim ura As New Timer With {.Interval = 300}
         AddHandler ura.Tick,
             Sub()
-                Dim z = Application.OpenForms.OfType(Of Zagon)().FirstOrDefault(Function(f) f.Visible)
-                If z Is Nothing Then Return
+                Dim okno = Application.OpenForms.OfType(Of Zagon)().FirstOrDefault(Function(f) f.Visible)
+                If okno Is Nothing Then Return
                 ura.Stop()
                 zaprto = True
-                z.Button3.PerformClick()
+                okno.Button3.PerformClick()
             End Sub
         ura.Start()
         IzpisNalepk.My.MyApplication.Main({})
