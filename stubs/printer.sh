@@ -6,7 +6,10 @@ command -v cupsd >/dev/null && command -v pdftotext >/dev/null && [ -e /usr/lib/
     apt-get update -q
     DEBIAN_FRONTEND=noninteractive apt-get install -y -q cups printer-driver-cups-pdf poppler-utils
 }
-pgrep -x cupsd >/dev/null || cupsd
-for i in $(seq 30); do lpstat -r 2>/dev/null | grep -q "is running" && break; sleep 1; done
+for i in $(seq 30); do
+    lpstat -r 2>/dev/null | grep -q "is running" && break
+    pgrep -x cupsd >/dev/null || cupsd
+    sleep 1
+done
 lpadmin -p PDF -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd -E
 lpadmin -d PDF
