@@ -12,13 +12,12 @@ Partial Class izpis
 
     ''' <summary>
     ''' Turns a centimetre string into hundredths of an inch, e.g. "2.5" gives 2.5 * 39.3700787 =
-    ''' 98.43. A dot is swapped for a comma so the implicit String to Single conversion, which
-    ''' follows the current culture, reads it as a decimal comma. Text that is not a number makes
-    ''' the conversion throw.
+    ''' 98.43. A comma is swapped for a dot and the text is read in the invariant culture, so "2,5"
+    ''' and "2.5" give 2.5 under any culture. Text that is not a number makes the conversion throw.
     ''' </summary>
     Public Function CmToPoints(ByVal Podatek As String) As Single
         Dim Podatek2 As Single
-        Podatek2 = Replace(Podatek, ".", ",") ' prepiše string v single
+        Podatek2 = Single.Parse(Replace(Podatek, ",", "."), Globalization.CultureInfo.InvariantCulture) ' prepiše string v single
 
         CmToPoints = Podatek2 * 39.3700787
     End Function

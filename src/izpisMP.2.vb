@@ -518,9 +518,9 @@ Partial Friend Class izpisMP
     ''' </summary>
     Function CmToPoints(ByVal Podatek As String) As Single
         Dim Primerjalnik As Single
-        ' Dots become commas before the implicit conversion to Single, which reads them as decimal
-        ' commas under a comma-decimal culture. A value that is not numeric throws here.
-        Primerjalnik = Replace(Podatek, ".", ",")
+        ' Commas become dots and the text is read in the invariant culture, so a decimal comma or
+        ' dot gives the same value under any culture. A value that is not numeric throws here.
+        Primerjalnik = Single.Parse(Replace(Podatek, ",", "."), Globalization.CultureInfo.InvariantCulture)
         Return Primerjalnik * 39.3700787
     End Function
 
