@@ -16,10 +16,7 @@ Partial Class izpis
     ''' and "2.5" give 2.5 under any culture. Text that is not a number makes the conversion throw.
     ''' </summary>
     Public Function CmToPoints(ByVal Podatek As String) As Single
-        Dim Podatek2 As Single
-        Podatek2 = Single.Parse(Replace(Podatek, ",", "."), Globalization.CultureInfo.InvariantCulture) ' prepiše string v single
-
-        CmToPoints = Podatek2 * 39.3700787
+        CmToPoints = Single.Parse(Replace(Podatek, ",", "."), Globalization.CultureInfo.InvariantCulture) * 39.3700787 ' prepiše string v single
     End Function
 
     Private Sub Shrani_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Shrani.Click 'Zapisovanje podatkov v datoteko

@@ -136,7 +136,6 @@ Partial Friend Class izpisMP
         Me.Controls(Ime).Text = Me.Controls(Ime).Text.Replace(".", ",")
         If Not IsNumeric(Me.Controls(Ime).Text) Then
             Me.Controls(Ime).ForeColor = Color.Red
-            Exit Sub
         ElseIf Me.Controls(Ime).Text <> TmpIme Then
             Me.Controls(Ime).ForeColor = Color.Blue
             tmpSprememba = "1"
@@ -156,7 +155,6 @@ Partial Friend Class izpisMP
         Else
             Me.Controls(Ime).ForeColor = Color.Black
         End If
-        Exit Sub
     End Sub
 #End Region
 
@@ -517,11 +515,9 @@ Partial Friend Class izpisMP
     ''' unit of a printer Graphics. Example: 2,5 cm gives 98,4.
     ''' </summary>
     Function CmToPoints(ByVal Podatek As String) As Single
-        Dim Primerjalnik As Single
         ' Commas become dots and the text is read in the invariant culture, so a decimal comma or
         ' dot gives the same value under any culture. A value that is not numeric throws here.
-        Primerjalnik = Single.Parse(Replace(Podatek, ",", "."), Globalization.CultureInfo.InvariantCulture)
-        Return Primerjalnik * 39.3700787
+        Return Single.Parse(Replace(Podatek, ",", "."), Globalization.CultureInfo.InvariantCulture) * 39.3700787
     End Function
 
     Private Sub Shrani_Click(sender As Object, e As EventArgs) Handles Shrani.Click

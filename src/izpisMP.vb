@@ -113,9 +113,7 @@ Partial Class izpisMP
     ''' Weight is checked both here and in Teza_Validated. Both run when the field is left.
     ''' </summary>
     Private Sub Teza_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Teza.LostFocus
-        Dim tmpIme As String = "Teza"
-        Dim tmpTekst As String = tmpTeza
-        KontrStevilkLostF(tmpIme, tmpTekst)
+        KontrStevilkLostF("Teza", tmpTeza)
 
         If Teza.ForeColor = Color.Black Then
             If Len(Teza.Text) < 0 Then
@@ -131,46 +129,34 @@ Partial Class izpisMP
     ''' </summary>
     Private Sub alk_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Alk.LostFocus
 
-        Dim tmpIme As String = "Alk"
-        Dim tmpTekst As String = tmpAlk
-        KontrStevilkLostF(tmpIme, tmpTekst)
+        KontrStevilkLostF("Alk", tmpAlk)
 
     End Sub
 
     Private Sub Levo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Levo.LostFocus
 
-        Dim tmpIme As String = "Levo"
-        Dim tmpTekst As String = tmpLevo
-        KontrStevilkLostF(tmpIme, tmpTekst)
+        KontrStevilkLostF("Levo", tmpLevo)
 
     End Sub
 
     Private Sub Zgoraj_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Zgoraj.LostFocus
 
-        Dim tmpIme As String = "Zgoraj"
-        Dim tmpTekst As String = tmpZgoraj
-        KontrStevilkLostF(tmpIme, tmpTekst)
+        KontrStevilkLostF("Zgoraj", tmpZgoraj)
 
     End Sub
 
     Private Sub Sirina_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Sirina.LostFocus
-        Dim tmpIme As String = "Sirina"
-        Dim tmpTekst As String = tmpSirina
-        KontrStevilkLostF(tmpIme, tmpTekst)
+        KontrStevilkLostF("Sirina", tmpSirina)
     End Sub
 
     Private Sub Visina_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Visina.LostFocus
 
-        Dim tmpIme As String = "Visina"
-        Dim tmpTekst As String = tmpVisina
-        KontrStevilkLostF(tmpIme, tmpTekst)
+        KontrStevilkLostF("Visina", tmpVisina)
 
     End Sub
 
     Private Sub StNalN_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles StNalN.LostFocus
-        Dim tmpIme As String = "StNalN"
-        Dim tmpTekst As String = tmpStNalN
-        KontrStevilkLostF(tmpIme, tmpTekst)
+        KontrStevilkLostF("StNalN", tmpStNalN)
 
         ' StNal fields take whole numbers only. This runs after the shared check, so a numeric
         ' value with a decimal part is set red and refocused even if the shared check had just
@@ -188,9 +174,7 @@ Partial Class izpisMP
     End Sub
 
     Private Sub StNalV_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles StNalV.LostFocus
-        Dim tmpIme As String = "StNalV"
-        Dim tmpTekst As String = tmpStNalV
-        KontrStevilkLostF(tmpIme, tmpTekst)
+        KontrStevilkLostF("StNalV", tmpStNalV)
 
         If StNalV.Text.Contains(".") = True Then
             MsgBox("V polju StNalV je dovoljen vpis celih števil, brez decimalne vejice ali pike.")
@@ -205,112 +189,76 @@ Partial Class izpisMP
     End Sub
 
     Private Sub DatumL_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles DatumL.LostFocus
-        Dim tmpIme As String = "DatumL"
-        Dim tmpTekst As String = tmpDatumL
-        KontrStevilkLostF(tmpIme, tmpTekst)
+        KontrStevilkLostF("DatumL", tmpDatumL)
     End Sub
 
     Private Sub DatumV_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles DatumV.LostFocus
-        Dim tmpIme As String = "DatumV"
-        Dim tmpTekst As String = tmpDatumV
-        KontrStevilkLostF(tmpIme, tmpTekst)
+        KontrStevilkLostF("DatumV", tmpDatumV)
     End Sub
 
     Private Sub LotL_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles LotL.LostFocus
-        Dim tmpIme As String = "LotL"
-        Dim tmpTekst As String = tmpLotL
-        KontrStevilkLostF(tmpIme, tmpTekst)
+        KontrStevilkLostF("LotL", tmpLotL)
     End Sub
 
     Private Sub LotV_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles LotV.LostFocus
-        Dim tmpIme As String = "LotV"
-        Dim tmpTekst As String = tmpLotV
-        KontrStevilkLostF(tmpIme, tmpTekst)
+        KontrStevilkLostF("LotV", tmpLotV)
     End Sub
 
     Private Sub TezaL_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TezaL.LostFocus
-        Dim tmpIme As String = "TezaL"
-        Dim tmpTekst As String = tmpTezaL
-        KontrStevilkLostF(tmpIme, tmpTekst)
+        KontrStevilkLostF("TezaL", tmpTezaL)
     End Sub
 
     Private Sub TezaV_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TezaV.LostFocus
-        Dim tmpIme As String = "TezaV"
-        Dim tmpTekst As String = tmpTezaV
-        KontrStevilkLostF(tmpIme, tmpTekst)
+        KontrStevilkLostF("TezaV", tmpTezaV)
     End Sub
 
     Private Sub AlkL_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles AlkL.LostFocus
-        Dim tmpIme As String = "AlkL"
-        Dim tmpTekst As String = tmpAlkL
-        KontrStevilkLostF(tmpIme, tmpTekst)
+        KontrStevilkLostF("AlkL", tmpAlkL)
     End Sub
 
     Private Sub alkV_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles AlkV.LostFocus
         ' Keyed lookup in a ControlCollection ignores case, so "alkV" finds the AlkV control.
-        Dim tmpIme As String = "alkV"
-        Dim tmpTekst As String = tmpAlkV
-        KontrStevilkLostF(tmpIme, tmpTekst)
+        KontrStevilkLostF("alkV", tmpAlkV)
     End Sub
 
     Private Sub VrstaL_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles VrstaL.LostFocus
-        Dim tmpIme As String = "VrstaL"
-        Dim tmpTekst As String = tmpVrstaL
-        KontrStevilkLostF(tmpIme, tmpTekst)
+        KontrStevilkLostF("VrstaL", tmpVrstaL)
     End Sub
 
     Private Sub VrstaV_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles VrstaV.LostFocus
-        Dim tmpIme As String = "VrstaV"
-        Dim tmpTekst As String = tmpVrstaV
-        KontrStevilkLostF(tmpIme, tmpTekst)
+        KontrStevilkLostF("VrstaV", tmpVrstaV)
     End Sub
 
     Private Sub NazivL_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles NazivL.LostFocus
-        Dim tmpIme As String = "NazivL"
-        Dim tmpTekst As String = tmpNazivL
-        KontrStevilkLostF(tmpIme, tmpTekst)
+        KontrStevilkLostF("NazivL", tmpNazivL)
     End Sub
 
     Private Sub NazivV_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles NazivV.LostFocus
-        Dim tmpIme As String = "NazivV"
-        Dim tmpTekst As String = tmpNazivV
-        KontrStevilkLostF(tmpIme, tmpTekst)
+        KontrStevilkLostF("NazivV", tmpNazivV)
     End Sub
 
     Private Sub NaslovL_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles NaslovL.LostFocus
-        Dim tmpIme As String = "NaslovL"
-        Dim tmpTekst As String = tmpNaslovL
-        KontrStevilkLostF(tmpIme, tmpTekst)
+        KontrStevilkLostF("NaslovL", tmpNaslovL)
     End Sub
 
     Private Sub NaslovV_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles NaslovV.LostFocus
-        Dim tmpIme As String = "NaslovV"
-        Dim tmpTekst As String = tmpNaslovV
-        KontrStevilkLostF(tmpIme, tmpTekst)
+        KontrStevilkLostF("NaslovV", tmpNaslovV)
     End Sub
 
     Private Sub PostaL_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles PostaL.LostFocus
-        Dim tmpIme As String = "PostaL"
-        Dim tmpTekst As String = tmpPostaL
-        KontrStevilkLostF(tmpIme, tmpTekst)
+        KontrStevilkLostF("PostaL", tmpPostaL)
     End Sub
 
     Private Sub PostaV_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles PostaV.LostFocus
-        Dim tmpIme As String = "PostaV"
-        Dim tmpTekst As String = tmpPostaV
-        KontrStevilkLostF(tmpIme, tmpTekst)
+        KontrStevilkLostF("PostaV", tmpPostaV)
     End Sub
 
     Private Sub TelefonL_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TelefonL.LostFocus
-        Dim tmpIme As String = "TelefonL"
-        Dim tmpTekst As String = tmpTelefonL
-        KontrStevilkLostF(tmpIme, tmpTekst)
+        KontrStevilkLostF("TelefonL", tmpTelefonL)
     End Sub
 
     Private Sub TelefonV_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TelefonV.LostFocus
-        Dim tmpIme As String = "TelefonV"
-        Dim tmpTekst As String = tmpTelefonV
-        KontrStevilkLostF(tmpIme, tmpTekst)
+        KontrStevilkLostF("TelefonV", tmpTelefonV)
     End Sub
 
     ''' <summary>
@@ -361,9 +309,7 @@ Partial Class izpisMP
         End If
     End Sub
     Private Sub Lot_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lot.Validated
-        Dim tmpIme As String = "Lot"
-        Dim tmpTekst As String = tmpLot
-        KontrTekst(tmpIme, tmpTekst)
+        KontrTekst("Lot", tmpLot)
     End Sub
     ''' <summary>
     ''' This repeats the dot-to-comma step so the comparison with tmpTeza uses the same form as the
@@ -421,27 +367,19 @@ Partial Class izpisMP
     ''' their LostFocus handlers.
     ''' </summary>
     Private Sub Levo_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Levo.Validated
-        Dim tmpIme As String = "Levo"
-        Dim tmpTekst As String = tmpLevo
-        KontrStevilk(tmpIme, tmpTekst)
+        KontrStevilk("Levo", tmpLevo)
     End Sub
 
     Private Sub Zgoraj_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Zgoraj.Validated
-        Dim tmpIme As String = "Zgoraj"
-        Dim tmpTekst As String = tmpZgoraj
-        KontrStevilk(tmpIme, tmpTekst)
+        KontrStevilk("Zgoraj", tmpZgoraj)
     End Sub
 
     Private Sub Sirina_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Sirina.Validated
-        Dim tmpIme As String = "Sirina"
-        Dim tmpTekst As String = tmpSirina
-        KontrStevilk(tmpIme, tmpTekst)
+        KontrStevilk("Sirina", tmpSirina)
     End Sub
 
     Private Sub Visina_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Visina.Validated
-        Dim tmpIme As String = "Visina"
-        Dim tmpTekst As String = tmpVisina
-        KontrStevilk(tmpIme, tmpTekst)
+        KontrStevilk("Visina", tmpVisina)
     End Sub
 
 End Class

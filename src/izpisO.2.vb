@@ -667,10 +667,9 @@ Partial Class izpisO
     Public Function CmToPoints(ByVal Podatek As String) As Single
         ' Commas are swapped for dots because the text is read as a Single in the invariant
         ' culture, so "2,5" and "2.5" both read as 2.5 whatever the current culture.
-        Dim tmpPodatek As Single = Single.Parse(Replace(Podatek, ",", "."), Globalization.CultureInfo.InvariantCulture)
         ' The factor is 100 / 2.54, so centimetres become hundredths of an inch, the default page
         ' unit of the printer Graphics. For example, 2,5 cm gives about 98.4 units.
-        CmToPoints = tmpPodatek * 39.3700787
+        CmToPoints = Single.Parse(Replace(Podatek, ",", "."), Globalization.CultureInfo.InvariantCulture) * 39.3700787
     End Function
     ''' <summary>
     ''' This only calls Zapisi and does not print.

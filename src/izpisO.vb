@@ -90,7 +90,6 @@ Partial Friend Class izpisO
     End Sub
 
     Private Sub Datum_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Datum.LostFocus
-        Dim originalColour As Color
         ' DateDiff in days from the entered date to now is positive only for a past day. Today
         ' gives 0 and passes. Yesterday gives 1 and is rejected.
         If DateDiff("d", Datum.Text, Now) > 0 Then
@@ -110,7 +109,6 @@ Partial Friend Class izpisO
         ' The numeric check runs first and sets the colour. The block below runs only when the
         ' value was left black, which means unchanged and valid.
         KontrStevilkLostF("Teza", tmpTeza)
-        Dim originalColour As Color
         If Teza.ForeColor = Color.Black Then
             If Len(Teza.Text) < 0 Then
                 MsgBox("V polju teža je lahko pozitivno število.")
@@ -142,7 +140,6 @@ Partial Friend Class izpisO
 
     Private Sub StNalN_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles StNalN.LostFocus
         KontrStevilkLostF("StNalN", tmpStNalN)
-        Dim originalColour As Color
         ' KontrStevilkLostF has already turned any dot into a comma, so a decimal entry such as
         ' "3.5" is caught by the comma test below as "3,5".
         If StNalN.Text.Contains(".") Then
@@ -159,7 +156,6 @@ Partial Friend Class izpisO
 
     Private Sub StNalV_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles StNalV.LostFocus
         KontrStevilkLostF("StNalV", tmpStNalV)
-        Dim originalColour As Color
         If StNalV.Text.Contains(".") Then
             MsgBox("V polju StNalV je dovoljen vpis celih števil, brez decimalne vejice ali pike.")
             StNalV.ForeColor = Color.Red
@@ -254,7 +250,6 @@ Partial Friend Class izpisO
         ' "12,5". IsNumeric then reads it with the current culture's separators.
         Me.Controls.Item(Ime).Text = Me.Controls.Item(Ime).Text.Replace(".", ",")
         Me.Controls.Item(Ime).Text = Me.Controls.Item(Ime).Text.Replace(" ", "")
-        Dim originalColour As Color
         ' An empty box is rejected like non-numeric text. It turns red and keeps focus, so the
         ' user cannot leave it blank.
         If Len(Me.Controls.Item(Ime).Text) = 0 Then
@@ -278,7 +273,6 @@ Partial Friend Class izpisO
     ''' colour and the flag also update on validation.
     ''' </summary>
     Private Sub datum_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Datum.Validated
-        Dim originalColour As Color
         If DateDiff("d", Datum.Text, Now) > 0 Then
             Datum.ForeColor = Color.Red
         ElseIf Datum.Text <> tmpDatum Then

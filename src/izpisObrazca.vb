@@ -108,14 +108,13 @@ Partial Class izpis
         Vrsta1Vel.Text = tmpVrsta1Vel
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim dlg As DialogResult, TmpMsg As String
+        Dim dlg As MsgBoxResult
         ' The question is asked only if some field was marked blue. If nothing changed, the form
         ' closes without saving.
         If tmpSprememba = "1" Then
-            TmpMsg = "Podatki, označeni z modro, so se spremenili! Ali shranim spremembe?"
-            dlg = MsgBox(TmpMsg, MsgBoxStyle.OkCancel, "OPOZORILO")
+            dlg = MsgBox("Podatki, označeni z modro, so se spremenili! Ali shranim spremembe?", MsgBoxStyle.OkCancel, "OPOZORILO")
             ' Zapisi runs before Close, while the form's controls still hold the edited values.
-            If dlg = 1 Then 'Pritisnjen gumb OK v draialnem oknu za opozorilo
+            If dlg = MsgBoxResult.Ok Then 'Pritisnjen gumb OK v draialnem oknu za opozorilo
                 Zapisi()
             End If
         End If
@@ -185,18 +184,14 @@ Partial Class izpis
     Private Sub StNalN_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles StNalN.LostFocus
         Call KontrStevilkLostF("StNalN", tmpStNalN)
         If StNalN.Text.Contains(".") Then
-            Dim TmpMsg As String
-            TmpMsg = "V polju StNalN je dovoljen vpis celih števil, brez decimalne vejice ali pike."
-            MsgBox(TmpMsg)
+            MsgBox("V polju StNalN je dovoljen vpis celih števil, brez decimalne vejice ali pike.")
             StNalN.ForeColor = Color.Red
             StNalN.Focus()
         End If
         ' KontrStevilkLostF has already turned points into commas, so this check also catches a
         ' decimal typed with a point. For example, "3.5" arrives here as "3,5".
         If StNalN.Text.Contains(",") Then
-            Dim TmpMsg As String
-            TmpMsg = "V polju StNalN je dovoljen vpis celih števil, brez decimalne vejice ali pike."
-            MsgBox(TmpMsg)
+            MsgBox("V polju StNalN je dovoljen vpis celih števil, brez decimalne vejice ali pike.")
             StNalN.ForeColor = Color.Red
             StNalN.Focus()
         End If
@@ -208,18 +203,14 @@ Partial Class izpis
     Private Sub StNalV_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles StNalV.LostFocus
         Call KontrStevilkLostF("StNalV", tmpStNalV)
         If StNalV.Text.Contains(".") Then
-            Dim TmpMsg As String
-            TmpMsg = "V polju StNalV je dovoljen vpis celih števil, brez decimalne vejice ali pike."
-            MsgBox(TmpMsg)
+            MsgBox("V polju StNalV je dovoljen vpis celih števil, brez decimalne vejice ali pike.")
             StNalV.ForeColor = Color.Red
             StNalV.Focus()
         End If
         ' A decimal point was already converted to a comma by KontrStevilkLostF, so this comma
         ' check is the one that rejects "3.5".
         If StNalV.Text.Contains(",") Then
-            Dim TmpMsg As String
-            TmpMsg = "V polju StNalV je dovoljen vpis celih števil, brez decimalne vejice ali pike."
-            MsgBox(TmpMsg)
+            MsgBox("V polju StNalV je dovoljen vpis celih števil, brez decimalne vejice ali pike.")
             StNalV.ForeColor = Color.Red
             StNalV.Focus()
         End If
