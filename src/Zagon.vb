@@ -6,8 +6,7 @@ Public Class Zagon
     ''' </summary>
     Private Sub Zagon_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Beri default nastavitve
-        tmpDatum = Format(DateAdd(DateInterval.Year, 1, Now), "")
-        tmpDatum = FormatDateTime(tmpDatum, 2)
+        tmpDatum = FormatDateTime(DateAdd(DateInterval.Year, 1, Now), DateFormat.ShortDate)
         tmpLot = "12345"
         tmpTeza = "900"
         tmpVrsta = "pomurski"

@@ -390,10 +390,10 @@ Partial Class izpis
         EnterVTab(e)
     End Sub
     Sub EnterVTab(ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        ' Enter (character 13) is turned into a Tab, so focus moves to the next control in tab
+        ' Enter is turned into a Tab, so focus moves to the next control in tab
         ' order and the field being left raises Validated. The key press is not marked handled, so
         ' the control still receives the Enter.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             SendKeys.Send("{TAB}")
         End If
     End Sub

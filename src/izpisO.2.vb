@@ -431,7 +431,7 @@ Partial Class izpisO
     ''' raises its Validated handler, so the value is checked as the operator moves on.
     ''' </summary>
     Public Sub EnterVTab(ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If e.KeyChar = ChrW(13) Then SendKeys.Send("{TAB}")
+        If e.KeyChar = ChrW(Keys.Enter) Then SendKeys.Send("{TAB}")
     End Sub
 
 #End Region
