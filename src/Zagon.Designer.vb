@@ -23,41 +23,41 @@ Partial Class Zagon
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Zagon))
-        Me.Izpis = New System.Windows.Forms.Button
-        Me.Button2 = New System.Windows.Forms.Button
-        Me.Button3 = New System.Windows.Forms.Button
+        Me.Liker = New System.Windows.Forms.Button
+        Me.Pomoc = New System.Windows.Forms.Button
+        Me.Zapri = New System.Windows.Forms.Button
         Me.Velike = New System.Windows.Forms.Button
         Me.Obesanke = New System.Windows.Forms.Button
         Me.Srednje = New System.Windows.Forms.Button
         Me.Male = New System.Windows.Forms.Button
         Me.SuspendLayout()
         '
-        'Izpis
+        'Liker
         '
-        Me.Izpis.Location = New System.Drawing.Point(135, 188)
-        Me.Izpis.Name = "Izpis"
-        Me.Izpis.Size = New System.Drawing.Size(168, 38)
-        Me.Izpis.TabIndex = 4
-        Me.Izpis.Text = "LIKER, ŽGANJE, MEDICA"
-        Me.Izpis.UseVisualStyleBackColor = True
+        Me.Liker.Location = New System.Drawing.Point(135, 188)
+        Me.Liker.Name = "Liker"
+        Me.Liker.Size = New System.Drawing.Size(168, 38)
+        Me.Liker.TabIndex = 4
+        Me.Liker.Text = "LIKER, ŽGANJE, MEDICA"
+        Me.Liker.UseVisualStyleBackColor = True
         '
-        'Button2
+        'Pomoc
         '
-        Me.Button2.Location = New System.Drawing.Point(38, 238)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(168, 38)
-        Me.Button2.TabIndex = 5
-        Me.Button2.Text = "Pomoč za nastavitev nalepke"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.Pomoc.Location = New System.Drawing.Point(38, 238)
+        Me.Pomoc.Name = "Pomoc"
+        Me.Pomoc.Size = New System.Drawing.Size(168, 38)
+        Me.Pomoc.TabIndex = 5
+        Me.Pomoc.Text = "Pomoč za nastavitev nalepke"
+        Me.Pomoc.UseVisualStyleBackColor = True
         '
-        'Button3
+        'Zapri
         '
-        Me.Button3.Location = New System.Drawing.Point(235, 238)
-        Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(168, 38)
-        Me.Button3.TabIndex = 6
-        Me.Button3.Text = "Zapri"
-        Me.Button3.UseVisualStyleBackColor = True
+        Me.Zapri.Location = New System.Drawing.Point(235, 238)
+        Me.Zapri.Name = "Zapri"
+        Me.Zapri.Size = New System.Drawing.Size(168, 38)
+        Me.Zapri.TabIndex = 6
+        Me.Zapri.Text = "Zapri"
+        Me.Zapri.UseVisualStyleBackColor = True
         '
         'Velike
         '
@@ -105,9 +105,9 @@ Partial Class Zagon
         Me.Controls.Add(Me.Srednje)
         Me.Controls.Add(Me.Obesanke)
         Me.Controls.Add(Me.Velike)
-        Me.Controls.Add(Me.Button3)
-        Me.Controls.Add(Me.Button2)
-        Me.Controls.Add(Me.Izpis)
+        Me.Controls.Add(Me.Zapri)
+        Me.Controls.Add(Me.Pomoc)
+        Me.Controls.Add(Me.Liker)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
         Me.MinimizeBox = False
@@ -117,9 +117,9 @@ Partial Class Zagon
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents Izpis As System.Windows.Forms.Button
-    Friend WithEvents Button2 As System.Windows.Forms.Button
-    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Liker As System.Windows.Forms.Button
+    Friend WithEvents Pomoc As System.Windows.Forms.Button
+    Friend WithEvents Zapri As System.Windows.Forms.Button
     Friend WithEvents Velike As System.Windows.Forms.Button
     Friend WithEvents Obesanke As System.Windows.Forms.Button
     Friend WithEvents Srednje As System.Windows.Forms.Button

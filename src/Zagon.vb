@@ -582,11 +582,11 @@ Public Class Zagon
     ''' <summary>
     ''' The form has no control box, so this button is the only way offered here to end the program.
     ''' </summary>
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub Zapri_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Zapri.Click
         Application.Exit()
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub Pomoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pomoc.Click
         Me.Hide()
         Dim pomoc As New Pomoc
         pomoc.Show()
@@ -634,14 +634,14 @@ Public Class Zagon
         izpis4.Show()
     End Sub
 
-    Private Sub Izpis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Izpis.Click
+    Private Sub Liker_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Liker.Click
         ' Layout 5 opens izpisMP; like the others, the file is closed before the form is shown.
         FileOpen(1, System.AppDomain.CurrentDomain.BaseDirectory & "podatki5.txt", OpenMode.Input)
         Beri()
         FileClose(1)
 
         Me.Hide()
-        Dim vp As New izpisMP
-        vp.Show()
+        Dim izpis5 As New izpisMP
+        izpis5.Show()
     End Sub
 End Class

@@ -45,7 +45,7 @@ Public Class IzpisTest
 
     <Fact>
     Public Sub Izpis_medice_natisne_alkohol_in_kolicino_z_enoto()
-        Dim mp = Odpri(Of izpisMP)(z.Izpis)
+        Dim mp = Odpri(Of izpisMP)(z.Liker)
         Mreza(mp, "1", "2")
         mp.Vrsta.Text = "l"
         mp.Teza.Text = "0,75"

@@ -14,7 +14,7 @@ Public Class UrejanjeTest
 
     <Fact>
     Public Sub Izbira_v_seznamu_oznaci_spremembo()
-        Dim mp = Odpri(Of izpisMP)(z.Izpis)
+        Dim mp = Odpri(Of izpisMP)(z.Liker)
         Assert.Equal("0", tmpSprememba)
         mp.Datum.SelectedItem = "sladki"
         Assert.Equal(Color.Blue, mp.Datum.ForeColor)
@@ -38,7 +38,7 @@ Public Class UrejanjeTest
         o.AlkV.Text = " "
         Assert.Equal({"V polju AlkV je dovoljen vpis številk"}, Odgovori("OK", Sub() Sprozi(o.AlkV, "LostFocus")))
         Assert.Equal(Color.Red, o.AlkV.ForeColor)
-        Dim mp = Odpri(Of izpisMP)(z.Izpis)
+        Dim mp = Odpri(Of izpisMP)(z.Liker)
         mp.Alk.Text = "x"
         Assert.Equal({"V polje alkohol je dovoljen vpis številk"}, Odgovori("OK", Sub() Sprozi(mp.Alk, "Validated")))
         Assert.Equal(Color.Red, mp.Alk.ForeColor)
@@ -55,7 +55,7 @@ Public Class UrejanjeTest
         Assert.Empty(Odgovori("OK", Sub() o.LotVel.Text = "12"))
         Assert.Single(Odgovori("OK", Sub() o.TelefonVel.Text = "12"))
         Assert.Equal("9", o.TelefonVel.Text)
-        Dim mp = Odpri(Of izpisMP)(z.Izpis)
+        Dim mp = Odpri(Of izpisMP)(z.Liker)
         Assert.Single(Odgovori("OK", Sub() mp.DatumVel.Text = "7"))
         Assert.Equal("18", mp.DatumVel.Text)
     End Sub
@@ -77,7 +77,7 @@ Public Class UrejanjeTest
         Assert.Single(Odgovori("OK", Sub() Sprozi(f.StNalN, "LostFocus")))
         Assert.Equal("2,5", f.StNalN.Text)
         Assert.Equal(Color.Red, f.StNalN.ForeColor)
-        Dim mp = Odpri(Of izpisMP)(z.Izpis)
+        Dim mp = Odpri(Of izpisMP)(z.Liker)
         mp.Hide()
         mp.StNalV.Text = "3"
         Assert.Empty(Odgovori("OK", Sub() Sprozi(mp.StNalV, "Validated")))
@@ -105,7 +105,7 @@ Public Class UrejanjeTest
     Public Sub Enter_se_premakne_naprej_kot_Tab()
         ' SendKeys goes to the active window, which a window manager sets (.ci/run starts one), and
         ' the Tab it sends is handled by the message loop, so the key press runs inside one.
-        Dim mp = Odpri(Of izpisMP)(z.Izpis)
+        Dim mp = Odpri(Of izpisMP)(z.Liker)
         mp.Activate()
         mp.Datum.Focus()
         Dim aktivno As Control = Nothing
@@ -154,7 +154,7 @@ Public Class UrejanjeTest
         Assert.True(o.IsDisposed)
         Assert.True(z.Visible)
         Assert.Equal("12345", Vrednosti(4)(1))
-        Dim mp = Odpri(Of izpisMP)(z.Izpis)
+        Dim mp = Odpri(Of izpisMP)(z.Liker)
         Assert.Empty(Odgovori("OK", AddressOf mp.Button1.PerformClick))
         Assert.True(mp.IsDisposed)
         Assert.True(z.Visible)

@@ -52,7 +52,7 @@ Public Class ZagonTest
     <InlineData("Srednje", 2, GetType(izpis))>
     <InlineData("Male", 3, GetType(izpis))>
     <InlineData("Obesanke", 4, GetType(izpisO))>
-    <InlineData("Izpis", 5, GetType(izpisMP))>
+    <InlineData("Liker", 5, GetType(izpisMP))>
     Public Sub Gumb_odpre_obrazec_s_svojo_datoteko(gumb As String, n As Integer, obrazec As Type)
         Zamenjaj(n, 1, "LOT" & n)
         Dim f = Odpri(Of Form)(z.Controls(gumb))
@@ -65,7 +65,7 @@ Public Class ZagonTest
 
     <Fact>
     Public Sub Pomoc_pokaze_sliko_in_Zapri_vrne_zacetno_okno()
-        Dim p = Odpri(Of Pomoc)(z.Button2)
+        Dim p = Odpri(Of Pomoc)(z.Pomoc)
         Assert.False(z.Visible)
         Assert.NotNull(p.PictureBox1.Image)
         Assert.Contains("Dimenzije nalepke", p.Label1.Text)
@@ -85,7 +85,7 @@ Public Class ZagonTest
                 If okno Is Nothing Then Return
                 ura.Stop()
                 zaprto = True
-                okno.Button3.PerformClick()
+                okno.Zapri.PerformClick()
             End Sub
         ura.Start()
         IzpisNalepk.My.MyApplication.Main({})
