@@ -76,8 +76,8 @@ Partial Class izpis
         Me.StNalV = New System.Windows.Forms.TextBox()
         Me.Label18 = New System.Windows.Forms.Label()
         Me.Label19 = New System.Windows.Forms.Label()
-        Me.Button1 = New System.Windows.Forms.Button()
-        Me.Button2 = New System.Windows.Forms.Button()
+        Me.Zapri = New System.Windows.Forms.Button()
+        Me.Izpis = New System.Windows.Forms.Button()
         Me.Shrani = New System.Windows.Forms.Button()
         Me.DatumPis = New System.Windows.Forms.ComboBox()
         Me.Label32 = New System.Windows.Forms.Label()
@@ -719,23 +719,23 @@ Partial Class izpis
         Me.Label19.TabIndex = 29
         Me.Label19.Text = "Vodoravno"
         '
-        'Button1
+        'Zapri
         '
-        Me.Button1.Location = New System.Drawing.Point(671, 103)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(108, 26)
-        Me.Button1.TabIndex = 102
-        Me.Button1.Text = "Zapri"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.Zapri.Location = New System.Drawing.Point(671, 103)
+        Me.Zapri.Name = "Zapri"
+        Me.Zapri.Size = New System.Drawing.Size(108, 26)
+        Me.Zapri.TabIndex = 102
+        Me.Zapri.Text = "Zapri"
+        Me.Zapri.UseVisualStyleBackColor = True
         '
-        'Button2
+        'Izpis
         '
-        Me.Button2.Location = New System.Drawing.Point(672, 37)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(107, 27)
-        Me.Button2.TabIndex = 100
-        Me.Button2.Text = "Izpis"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.Izpis.Location = New System.Drawing.Point(672, 37)
+        Me.Izpis.Name = "Izpis"
+        Me.Izpis.Size = New System.Drawing.Size(107, 27)
+        Me.Izpis.TabIndex = 100
+        Me.Izpis.Text = "Izpis"
+        Me.Izpis.UseVisualStyleBackColor = True
         '
         'Shrani
         '
@@ -1160,11 +1160,11 @@ Partial Class izpis
         Me.Controls.Add(Me.VrstaV)
         Me.Controls.Add(Me.Sirina)
         Me.Controls.Add(Me.VrstaL)
-        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.Izpis)
         Me.Controls.Add(Me.TezaP)
         Me.Controls.Add(Me.Label12)
         Me.Controls.Add(Me.TezaV)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.Zapri)
         Me.Controls.Add(Me.TezaL)
         Me.Controls.Add(Me.Label13)
         Me.Controls.Add(Me.LotP)

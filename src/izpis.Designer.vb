@@ -64,8 +64,8 @@ Partial Class izpis
     Friend WithEvents Label17 As System.Windows.Forms.Label
     Friend WithEvents Label18 As System.Windows.Forms.Label
     Friend WithEvents Label19 As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Zapri As System.Windows.Forms.Button
+    Friend WithEvents Izpis As System.Windows.Forms.Button
     Dim printFont As Font
     Dim pisavaTNR9 As Font
     Dim pisavaTNR10 As Font

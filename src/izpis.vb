@@ -402,7 +402,7 @@ Partial Class izpis
         InitializeComponent()
 
     End Sub
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub Izpis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Izpis.Click
         ' Zapisi runs first. Printing and pd_PrintPage read the tmp fields, not the text boxes.
         Zapisi()
         Printing()

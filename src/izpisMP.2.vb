@@ -424,7 +424,7 @@ Partial Friend Class izpisMP
     ''' <summary>
     ''' Printing reads only the tmp* values, never the text boxes. Zapisi is therefore called first.
     ''' </summary>
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub Izpis_Click(sender As Object, e As EventArgs) Handles Izpis.Click
         Zapisi()
         Printing()
     End Sub

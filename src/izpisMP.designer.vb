@@ -62,8 +62,8 @@ Partial Class izpisMP
     Friend WithEvents Label17 As System.Windows.Forms.Label
     Friend WithEvents Label18 As System.Windows.Forms.Label
     Friend WithEvents Label19 As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Zapri As System.Windows.Forms.Button
+    Friend WithEvents Izpis As System.Windows.Forms.Button
     Private printFont As Font
     Private pisavaTNR9, pisavaTNR10, pisavaTNR18, pisavaDatum, pisavaLot, pisavaAlk, pisavaTeza, pisavaVrsta, pisavaNaziv, pisavaNaslov, pisavaPosta, pisavaTelefon As Font
     Private streamToPrint As System.IO.StreamReader

@@ -89,7 +89,7 @@ Partial Class izpisMP
         AlkVel.Text = tmpAlkVel
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Zapri_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Zapri.Click
         ' "1" means at least one field was edited to differ from its stored value since load.
         If tmpSprememba = "1" Then
             Select Case MsgBox("Podatki, označeni z modro, so se spremenili! Ali shranim spremembe?", vbOKCancel, "OPOZORILO")

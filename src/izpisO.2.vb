@@ -448,7 +448,7 @@ Partial Class izpisO
     ''' <summary>
     ''' Zapisi runs before Printing reads the tmp values for fonts and positions.
     ''' </summary>
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub Izpis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Izpis.Click
         Zapisi()
         Printing()
     End Sub

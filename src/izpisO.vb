@@ -79,7 +79,7 @@ Partial Friend Class izpisO
         AlkVel.Text = tmpAlkVel
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Zapri_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Zapri.Click
         ' The save prompt appears only after some handler set the flag. Cancel closes without
         ' calling Zapisi, and the edits are lost.
         If tmpSprememba = "1" Then If MsgBox("Podatki, označeni z modro, so se spremenili! Ali shranim spremembe?", MsgBoxStyle.OkCancel, "OPOZORILO") = MsgBoxResult.Ok Then Zapisi()

@@ -107,7 +107,7 @@ Partial Class izpis
         Vrsta1Pis.Text = tmpVrsta1Pis
         Vrsta1Vel.Text = tmpVrsta1Vel
     End Sub
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Zapri_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Zapri.Click
         Dim dlg As MsgBoxResult
         ' The question is asked only if some field was marked blue. If nothing changed, the form
         ' closes without saving.

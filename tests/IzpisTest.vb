@@ -17,7 +17,7 @@ Public Class IzpisTest
         Dim f = Odpri(Of izpis)(z.Velike)
         Mreza(f, "2", "3")
         f.LotP.Checked = False
-        Dim besede = Natisni(f.Button2)
+        Dim besede = Natisni(f.Izpis)
         Dim teza = besede.Where(Function(b) b.Item1 = "900").ToList()
         Assert.Equal(6, teza.Count)
         Assert.Equal(6, besede.Where(Function(b) b.Item1 = "g").Count())
@@ -37,7 +37,7 @@ Public Class IzpisTest
         Dim o = Odpri(Of izpisO)(z.Obesanke)
         Mreza(o, "2", "2")
         o.Teza.Text = "450"
-        Dim besede = Natisni(o.Button2)
+        Dim besede = Natisni(o.Izpis)
         Assert.Equal(4, besede.Where(Function(b) b.Item1 = "450").Count())
         Assert.Equal(4, besede.Where(Function(b) b.Item1 = "g").Count())
         Assert.Equal(4, besede.Where(Function(b) b.Item1 = "12345").Count())
@@ -50,7 +50,7 @@ Public Class IzpisTest
         mp.Vrsta.Text = "l"
         mp.Teza.Text = "0,75"
         mp.LotP.Checked = False
-        Dim besede = Natisni(mp.Button2).Select(Function(b) b.Item1).ToList()
+        Dim besede = Natisni(mp.Izpis).Select(Function(b) b.Item1).ToList()
         Assert.Equal(2, besede.Where(Function(b) b = "vol.").Count())
         Assert.Equal(2, besede.Where(Function(b) b = "0,75").Count())
         Assert.Equal(2, besede.Where(Function(b) b = "l").Count())

@@ -143,19 +143,19 @@ Public Class UrejanjeTest
         Dim f = Odpri(Of izpis)(z.Velike)
         f.Lot.Text = "L-1"
         Sprozi(f.Lot, "Validated")
-        Assert.Equal({Vprasanje}, Odgovori("OK", AddressOf f.Button1.PerformClick))
+        Assert.Equal({Vprasanje}, Odgovori("OK", AddressOf f.Zapri.PerformClick))
         Assert.True(f.IsDisposed)
         Assert.True(z.Visible)
         Assert.Equal("L-1", Vrednosti(1)(1))
         Dim o = Odpri(Of izpisO)(z.Obesanke)
         o.Lot.Text = "L-4"
         Sprozi(o.Lot, "Validated")
-        Assert.Equal({Vprasanje}, Odgovori("Cancel", AddressOf o.Button1.PerformClick))
+        Assert.Equal({Vprasanje}, Odgovori("Cancel", AddressOf o.Zapri.PerformClick))
         Assert.True(o.IsDisposed)
         Assert.True(z.Visible)
         Assert.Equal("12345", Vrednosti(4)(1))
         Dim mp = Odpri(Of izpisMP)(z.Liker)
-        Assert.Empty(Odgovori("OK", AddressOf mp.Button1.PerformClick))
+        Assert.Empty(Odgovori("OK", AddressOf mp.Zapri.PerformClick))
         Assert.True(mp.IsDisposed)
         Assert.True(z.Visible)
     End Sub
