@@ -444,25 +444,25 @@ Partial Class izpis
     Private Sub pd_PrintPage(ByVal sender As System.Object, _
         ByVal ev As System.Drawing.Printing.PrintPageEventArgs)
 
-        Dim maxm As Single
-        Dim maxn As Single
+        Dim j As Single
+        Dim i As Single
 
         Dim x As Single
         Dim y As Single
         Dim xSirina As Single
         Dim vDolzin As Single
-        maxm = 0
-        maxn = 0
+        j = 0
+        i = 0
         x = CmToPoints(tmpLevo)
         xSirina = CmToPoints(tmpSirina)
         y = CmToPoints(tmpZgoraj)
         vDolzin = CmToPoints(tmpVisina)
-        Dim text As String
-        Dim polnilo As String
+        Dim DatumTmp As String
+        Dim Enota As String
         ' The unit depends on the size of tmpTeza: above 10 prints " ml", otherwise " l". For
         ' example 750 prints "750 ml", while 1 and exactly 10 print "1 l" and "10 l". CDbl throws
         ' if tmpTeza is not a number. This unit is used only by the type "5" branch.
-        If CDbl(tmpTeza) > 10 Then polnilo = " ml" Else polnilo = " l"
+        If CDbl(tmpTeza) > 10 Then Enota = " ml" Else Enota = " l"
 
         ' With Center alignment the X coordinate is the horizontal centre of the text, so the L
         ' offsets of the centred fields locate their middle, not their left edge.
@@ -474,70 +474,70 @@ Partial Class izpis
         Dim xSFdesno As New StringFormat
         xSFdesno.Alignment = StringAlignment.Far
 
-        ' maxm counts tmpStNalN rows, stepping down by the label height. maxn counts tmpStNalV
+        ' j counts tmpStNalN rows, stepping down by the label height. i counts tmpStNalV
         ' columns, stepping right by the label width. With tmpStNalN = 3 and tmpStNalV = 2, six
         ' labels are drawn. A count of 0 or less draws nothing. Each field sits at the margin
         ' (tmpLevo, tmpZgoraj) plus the label index times the label size plus that field's own L
         ' and V offset, so the offsets repeat identically in every label.
-        For maxm = 0 To (tmpStNalN - 1)
+        For j = 0 To (tmpStNalN - 1)
 
 
-            For maxn = 0 To (tmpStNalV - 1)
+            For i = 0 To (tmpStNalV - 1)
                 'Datum
-                text = tmpDatum
+                DatumTmp = tmpDatum
                 ' The date is reformatted for printing. A leading dot is added so the day's
                 ' leading zero also follows a dot. Replacing ".0" drops leading zeros, every dot
                 ' then gets a trailing space, double spaces are collapsed, and Mid removes the
                 ' added dot and keeps at most 15 characters. Example: "05.03.2024" becomes
                 ' ".05.03.2024", then ". 5. 3.2024", then ".  5.  3. 2024", then ". 5. 3. 2024",
                 ' and finally " 5. 3. 2024", which keeps one leading space.
-                text = "." & text
-                text = Replace(text, ".0", ". ", 1, -1, vbBinaryCompare)
-                text = Replace(text, ".", ". ", 1, -1, vbBinaryCompare)
-                text = Replace(text, "  ", " ", 1, -1, vbBinaryCompare)
-                text = Mid(text, 2, 15)
+                DatumTmp = "." & DatumTmp
+                DatumTmp = Replace(DatumTmp, ".0", ". ", 1, -1, vbBinaryCompare)
+                DatumTmp = Replace(DatumTmp, ".", ". ", 1, -1, vbBinaryCompare)
+                DatumTmp = Replace(DatumTmp, "  ", " ", 1, -1, vbBinaryCompare)
+                DatumTmp = Mid(DatumTmp, 2, 15)
                 ' A field is drawn only when its tmp...P value is "1"; any other value leaves it
                 ' off every label.
-                If tmpDatumP = "1" Then ev.Graphics.DrawString(text, pisavaDatum, Brushes.Black, x + maxn * xSirina + CmToPoints(tmpDatumL), y + maxm * vDolzin + CmToPoints(tmpDatumV))
+                If tmpDatumP = "1" Then ev.Graphics.DrawString(DatumTmp, pisavaDatum, Brushes.Black, x + i * xSirina + CmToPoints(tmpDatumL), y + j * vDolzin + CmToPoints(tmpDatumV))
                 'Lot
-                If tmpLotP = "1" Then ev.Graphics.DrawString(tmpLot, pisavaLot, Brushes.Black, x + maxn * xSirina + CmToPoints(tmpLotL), y + maxm * vDolzin + CmToPoints(tmpLotV))
+                If tmpLotP = "1" Then ev.Graphics.DrawString(tmpLot, pisavaLot, Brushes.Black, x + i * xSirina + CmToPoints(tmpLotL), y + j * vDolzin + CmToPoints(tmpLotV))
                 'vrsta
-                If tmpVrstaP = "1" Then ev.Graphics.DrawString(tmpVrsta, pisavaVrsta, Brushes.Black, x + maxn * xSirina + CmToPoints(tmpVrstaL), y + maxm * vDolzin + CmToPoints(tmpVrstaV))
+                If tmpVrstaP = "1" Then ev.Graphics.DrawString(tmpVrsta, pisavaVrsta, Brushes.Black, x + i * xSirina + CmToPoints(tmpVrstaL), y + j * vDolzin + CmToPoints(tmpVrstaV))
                 'vrsta1
-                If tmpVrsta1P = "1" Then ev.Graphics.DrawString(tmpVrsta1, pisavaVrsta1, Brushes.Black, x + maxn * xSirina + CmToPoints(tmpVrsta1L), y + maxm * vDolzin + CmToPoints(tmpVrsta1V), xSFdesno)
+                If tmpVrsta1P = "1" Then ev.Graphics.DrawString(tmpVrsta1, pisavaVrsta1, Brushes.Black, x + i * xSirina + CmToPoints(tmpVrsta1L), y + j * vDolzin + CmToPoints(tmpVrsta1V), xSFdesno)
 
                 ' tmpTipNalepke "5" selects the layout with tmpAlk in " vol %", tmpTeza with the
                 ' ml/l unit, and centred tmpNaziv, tmpNaslov, tmpPosta and tmpTelefon. Any other
                 ' value prints tmpTeza in " g", left-aligned, and never prints tmpAlk.
                 If tmpTipNalepke <> "5" Then
                     'teza
-                    If tmpTezaP = "1" Then ev.Graphics.DrawString(tmpTeza & " g", pisavaTeza, Brushes.Black, x + maxn * xSirina + CmToPoints(tmpTezaL), y + maxm * vDolzin + CmToPoints(tmpTezaV))
+                    If tmpTezaP = "1" Then ev.Graphics.DrawString(tmpTeza & " g", pisavaTeza, Brushes.Black, x + i * xSirina + CmToPoints(tmpTezaL), y + j * vDolzin + CmToPoints(tmpTezaV))
                     'naziv
-                    If tmpNazivP = "1" Then ev.Graphics.DrawString(tmpNaziv, pisavaNaziv, Brushes.Black, x + maxn * xSirina + CmToPoints(tmpNazivL), y + maxm * vDolzin + CmToPoints(tmpNazivV))
+                    If tmpNazivP = "1" Then ev.Graphics.DrawString(tmpNaziv, pisavaNaziv, Brushes.Black, x + i * xSirina + CmToPoints(tmpNazivL), y + j * vDolzin + CmToPoints(tmpNazivV))
                     'naslov
-                    If tmpNaslovP = "1" Then ev.Graphics.DrawString(tmpNaslov, pisavaNaslov, Brushes.Black, x + maxn * xSirina + CmToPoints(tmpNaslovL), y + maxm * vDolzin + CmToPoints(tmpNaslovV))
+                    If tmpNaslovP = "1" Then ev.Graphics.DrawString(tmpNaslov, pisavaNaslov, Brushes.Black, x + i * xSirina + CmToPoints(tmpNaslovL), y + j * vDolzin + CmToPoints(tmpNaslovV))
                     'posta
-                    If tmpPostaP = "1" Then ev.Graphics.DrawString(tmpPosta, pisavaPosta, Brushes.Black, x + maxn * xSirina + CmToPoints(tmpPostaL), y + maxm * vDolzin + CmToPoints(tmpPostaV))
+                    If tmpPostaP = "1" Then ev.Graphics.DrawString(tmpPosta, pisavaPosta, Brushes.Black, x + i * xSirina + CmToPoints(tmpPostaL), y + j * vDolzin + CmToPoints(tmpPostaV))
                     'telefon
-                    If tmpTelefonP = "1" Then ev.Graphics.DrawString(tmpTelefon, pisavaTelefon, Brushes.Black, x + maxn * xSirina + CmToPoints(tmpTelefonL), y + maxm * vDolzin + CmToPoints(tmpTelefonV))
+                    If tmpTelefonP = "1" Then ev.Graphics.DrawString(tmpTelefon, pisavaTelefon, Brushes.Black, x + i * xSirina + CmToPoints(tmpTelefonL), y + j * vDolzin + CmToPoints(tmpTelefonV))
                 Else
                     'Alk
-                    If tmpAlkP = "1" Then ev.Graphics.DrawString(tmpAlk & " vol %", pisavaAlk, Brushes.Black, x + maxn * xSirina + CmToPoints(tmpAlkL), y + maxm * vDolzin + CmToPoints(tmpAlkV))
+                    If tmpAlkP = "1" Then ev.Graphics.DrawString(tmpAlk & " vol %", pisavaAlk, Brushes.Black, x + i * xSirina + CmToPoints(tmpAlkL), y + j * vDolzin + CmToPoints(tmpAlkV))
                     'teza
-                    If tmpTezaP = "1" Then ev.Graphics.DrawString(tmpTeza & polnilo, pisavaTeza, Brushes.Black, x + maxn * xSirina + CmToPoints(tmpTezaL), y + maxm * vDolzin + CmToPoints(tmpTezaV))
+                    If tmpTezaP = "1" Then ev.Graphics.DrawString(tmpTeza & Enota, pisavaTeza, Brushes.Black, x + i * xSirina + CmToPoints(tmpTezaL), y + j * vDolzin + CmToPoints(tmpTezaV))
                     'naziv
-                    If tmpNazivP = "1" Then ev.Graphics.DrawString(tmpNaziv, pisavaNaziv, Brushes.Black, x + maxn * xSirina + CmToPoints(tmpNazivL), y + maxm * vDolzin + CmToPoints(tmpNazivV), xSF)
+                    If tmpNazivP = "1" Then ev.Graphics.DrawString(tmpNaziv, pisavaNaziv, Brushes.Black, x + i * xSirina + CmToPoints(tmpNazivL), y + j * vDolzin + CmToPoints(tmpNazivV), xSF)
                     'naslov
-                    If tmpNaslovP = "1" Then ev.Graphics.DrawString(tmpNaslov, pisavaNaslov, Brushes.Black, x + maxn * xSirina + CmToPoints(tmpNaslovL), y + maxm * vDolzin + CmToPoints(tmpNaslovV), xSF)
+                    If tmpNaslovP = "1" Then ev.Graphics.DrawString(tmpNaslov, pisavaNaslov, Brushes.Black, x + i * xSirina + CmToPoints(tmpNaslovL), y + j * vDolzin + CmToPoints(tmpNaslovV), xSF)
                     'posta
-                    If tmpPostaP = "1" Then ev.Graphics.DrawString(tmpPosta, pisavaPosta, Brushes.Black, x + maxn * xSirina + CmToPoints(tmpPostaL), y + maxm * vDolzin + CmToPoints(tmpPostaV), xSF)
+                    If tmpPostaP = "1" Then ev.Graphics.DrawString(tmpPosta, pisavaPosta, Brushes.Black, x + i * xSirina + CmToPoints(tmpPostaL), y + j * vDolzin + CmToPoints(tmpPostaV), xSF)
                     'telefon
-                    If tmpTelefonP = "1" Then ev.Graphics.DrawString(tmpTelefon, pisavaTelefon, Brushes.Black, x + maxn * xSirina + CmToPoints(tmpTelefonL), y + maxm * vDolzin + CmToPoints(tmpTelefonV), xSF)
+                    If tmpTelefonP = "1" Then ev.Graphics.DrawString(tmpTelefon, pisavaTelefon, Brushes.Black, x + i * xSirina + CmToPoints(tmpTelefonL), y + j * vDolzin + CmToPoints(tmpTelefonV), xSF)
                 End If
 
 
-            Next maxn
-        Next maxm
+            Next i
+        Next j
     End Sub
 
 

@@ -1,7 +1,7 @@
 Partial Friend Class izpisMP
     Inherits System.Windows.Forms.Form
 
-    Private Sub Datum_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Datum.SelectedValueChanged
+    Private Sub Datum_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Datum.SelectedValueChanged
         Call SpremIzbor("Datum", tmpDatum)
     End Sub
 

@@ -558,26 +558,26 @@ Partial Class izpisO
             ' HasMorePages is never set, so all rows and columns must fit on the single page that
             ' is printed.
             For Tx0 = 0 To tmpStNalV - 1
-                Dim tmpDatu As String = tmpDatum
+                Dim DatumTmp As String = tmpDatum
 
 
                 ' The dot added in front lets the first part of the date also follow a dot, so it
                 ' gets the same leading-zero handling as the later parts.
-                tmpDatu = "." & tmpDatu
+                DatumTmp = "." & DatumTmp
                 ' Each part that starts with a zero loses that zero, and a space takes its place.
                 ' For example, ".07.09" becomes ". 7. 9".
-                tmpDatu = Replace(tmpDatu, ".0", ". ")
-                tmpDatu = Replace(tmpDatu, ".", ". ")
+                DatumTmp = Replace(DatumTmp, ".0", ". ")
+                DatumTmp = Replace(DatumTmp, ".", ". ")
                 ' The previous step puts a space after every dot, which leaves two spaces where a
                 ' zero was removed. This collapses them back to one space.
-                tmpDatu = Replace(tmpDatu, "  ", " ")
+                DatumTmp = Replace(DatumTmp, "  ", " ")
                 ' This drops the added dot and keeps at most 15 characters. The result still
                 ' starts with the space that followed that dot.
-                tmpDatu = Mid(tmpDatu, 2, 15)
+                DatumTmp = Mid(DatumTmp, 2, 15)
 
                 ' A field is drawn only when its flag is exactly "1". Any other value hides it.
                 If tmpDatumP = "1" Then
-                    ev.Graphics.DrawString(tmpDatu, pisavaDatum, Brushes.Black, _
+                    ev.Graphics.DrawString(DatumTmp, pisavaDatum, Brushes.Black, _
                     VodLevo + Tx0 * VodSirina + CmToPoints(tmpDatumL), VodZgoraj + Ty0 * VodVisina + CmToPoints(tmpDatumV))
                 End If
 
