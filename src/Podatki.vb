@@ -2,7 +2,7 @@
 ''' One shared copy for the whole program, with no locking. Strings stay Nothing until assigned, so
 ''' readers must handle that.
 ''' </summary>
-Module Module1
+Module Podatki
     Public tmpDatum, tmpDatumL, tmpDatumV As String
     ''' <summary>
     ''' Defaults to False, so the field stays off until set.
