@@ -158,7 +158,7 @@ Partial Friend Class izpisMP
     End Sub
 #End Region
 
-#Region "KeyDownEvents"
+#Region "KeyPressEvents"
 
     Private Sub Datum_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles Datum.KeyPress
         EnterVTab(e)
